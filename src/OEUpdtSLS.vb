@@ -154,4 +154,122 @@ Partial Public Class OEUpdtSLS
     ''' Boolean fields start False, so each flag reads False until it is explicitly assigned.
     ''' </summary>
     Dim AlowAdd, AlowEdt, AlowDel, AlowPrnt As Boolean     ' For Assuring Permission for ADD/EDIT/DELETE/PRINT
+    ' ---- Database ----
+    Private Function OpenConn() As NpgsqlConnection
+        Dim cn As New NpgsqlConnection(ConfigurationManager.ConnectionStrings("OEUpdtSLS").ConnectionString)
+        cn.Open()
+        Return cn
+    End Function
+
+    ' A command whose values go in as the parameters @p0, @p1, ...
+    Private Function MakeCmd(ByVal sql As String, ByVal cn As NpgsqlConnection, ByVal tr As NpgsqlTransaction, ByVal prms() As Object) As NpgsqlCommand
+        Dim cmd As New NpgsqlCommand(sql, cn, tr)
+        For i As Integer = 0 To prms.Length - 1
+            cmd.Parameters.AddWithValue("p" & i, If(prms(i), DBNull.Value))
+        Next
+        Return cmd
+    End Function
+
+    Private Function GetData(ByVal sql As String, ByVal ParamArray prms() As Object) As DataTable
+        Dim dt As New DataTable
+        Using cn = OpenConn(), da As New NpgsqlDataAdapter(MakeCmd(sql, cn, Nothing, prms))
+            da.Fill(dt)
+        End Using
+        Return dt
+    End Function
+
+    ' ---- Opening and closing the screen ----
+    Private Sub OEUpdtSLS_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        mCurrDate = Date.Today
+        Dim dt = GetData("SELECT coalesce(alowadd,false), coalesce(alowedt,false), coalesce(alowdel,false), coalesce(alowprnt,false) FROM userrights WHERE username=@p0 AND formname=@p1", Environment.UserName, Me.Name)
+        If dt.Rows.Count > 0 Then
+            AlowAdd = dt.Rows(0)(0) : AlowEdt = dt.Rows(0)(1) : AlowDel = dt.Rows(0)(2) : AlowPrnt = dt.Rows(0)(3)
+        End If
+        For Each r As DataRow In GetData("SELECT projdesc FROM projects ORDER BY projdesc").Rows
+            projdesc.Items.Add(r(0))
+        Next
+        DataGridView1.AllowUserToAddRows = False
+        For Each c In {"itemcode|Item Id", "itemdesc|Item Name", "qty|Qty", "rate|Rate", "amount|Amount", "discamnt|Discount", "staxrate|S.Tax %", "staxamnt|S.Tax", "netamnt|Net Amount"}
+            DataGridView1.Columns.Add(c.Split("|")(0), c.Split("|")(1))
+        Next
+        For Each c In {"itemdesc", "amount", "staxamnt", "netamnt"}
+            DataGridView1.Columns(c).ReadOnly = True
+        Next
+        mQuery = "SELECT h.*, c.corrdesc FROM slsinvoice h LEFT JOIN customers c ON c.corrcode = h.corrcode WHERE h.vochtype = 'SLS'"
+        ShowRecord(FindTranno("ORDER BY vochno DESC"))
+        SetMode(False)
+    End Sub
+
+    Private Sub cmdExt_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdExt.Click
+        Me.Close()
+    End Sub
+
+    ' ---- Showing an invoice ----
+    ' The tranno of the first SLS invoice that the condition and order give; 0 when there is none.
+    Private Function FindTranno(ByVal cond As String, ByVal ParamArray prms() As Object) As Integer
+        Dim dt = GetData("SELECT tranno FROM slsinvoice WHERE vochtype = 'SLS' " & cond & " LIMIT 1", prms)
+        Return If(dt.Rows.Count = 0, 0, dt.Rows(0)(0))
+    End Function
+
+    Private Sub ClearFields()
+        For Each t In {vochtype, vochno, corrcode, corrdesc, prtyname, refno, remarks, staxinvno, srbinvno, sordno}
+            t.Text = ""
+        Next
+        invctype.SelectedIndex = -1
+        projdesc.Text = ""
+        vochdate.Value = mCurrDate
+        isCancel.Visible = False
+        DataGridView1.Rows.Clear()
+        CalcTotals()
+    End Sub
+
+    ' Shows the invoice with this tranno, its lines and totals; a blank form when there is none.
+    Private Sub ShowRecord(ByVal tranno As Integer)
+        ClearFields()
+        Dim dt = GetData(mQuery & " AND h.tranno = @p0", tranno)
+        mtranno = 0 : CurRec = 0
+        If dt.Rows.Count = 0 Then Exit Sub
+        Dim r = dt.Rows(0)
+        mtranno = r("tranno") : CurRec = r("vochno")
+        vochtype.Text = r("vochtype") : vochno.Text = r("vochno")
+        If Not IsDBNull(r("vochdate")) Then vochdate.Value = r("vochdate")
+        invctype.SelectedItem = r("invctype").ToString
+        For Each t In {corrcode, corrdesc, prtyname, refno, remarks, staxinvno, srbinvno, sordno}
+            t.Text = r(t.Name).ToString
+        Next
+        projdesc.Text = r("projdesc").ToString
+        isCancel.Visible = r("iscancel").Equals(True)
+        For Each d As DataRow In GetData("SELECT d.itemcode, i.itemdesc, d.qty, d.rate, d.amount, d.discamnt, d.staxrate, d.staxamnt, d.netamnt FROM slsinvdetail d LEFT JOIN items i ON i.itemcode = d.itemcode WHERE d.tranno = @p0 ORDER BY d.srno", tranno).Rows
+            DataGridView1.Rows.Add(d.ItemArray)
+        Next
+        CalcTotals()
+    End Sub
+
+    ' The four totals over the lines.
+    Private Sub CalcTotals()
+        Dim t(3) As Decimal, cols = {"amount", "discamnt", "staxamnt", "netamnt"}
+        For Each r As DataGridViewRow In DataGridView1.Rows
+            For i = 0 To 3
+                t(i) += Val(r.Cells(cols(i)).Value & "")
+            Next
+        Next
+        tamount.Text = Format(t(0), "0.00") : tdiscamnt.Text = Format(t(1), "0.00")
+        tstaxamnt.Text = Format(t(2), "0.00") : tnetamnt.Text = Format(t(3), "0.00")
+    End Sub
+
+    ' View mode locks the inputs; while adding or editing only Save and Undo are on the toolbar.
+    Private Sub SetMode(ByVal editing As Boolean)
+        For Each t In {corrcode, prtyname, refno, remarks, staxinvno, srbinvno}
+            t.ReadOnly = Not editing
+        Next
+        For Each c As Control In {vochdate, invctype, projdesc, h_corrcode, BAdd, BDel}
+            c.Enabled = editing
+        Next
+        For Each c In {"itemcode", "qty", "rate", "discamnt", "staxrate"}
+            DataGridView1.Columns(c).ReadOnly = Not editing
+        Next
+        For Each it As ToolStripItem In ToolStrip.Items
+            it.Enabled = (it Is cmdSav OrElse it Is cmdRev) = editing
+        Next
+    End Sub
 End Class
