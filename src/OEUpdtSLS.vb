@@ -255,6 +255,7 @@ Partial Public Class OEUpdtSLS
         Next
         tamount.Text = Format(t(0), "0.00") : tdiscamnt.Text = Format(t(1), "0.00")
         tstaxamnt.Text = Format(t(2), "0.00") : tnetamnt.Text = Format(t(3), "0.00")
+        ShowAdv()
     End Sub
 
     ' View mode locks the inputs; while adding or editing only Save and Undo are on the toolbar.
@@ -271,5 +272,160 @@ Partial Public Class OEUpdtSLS
         For Each it As ToolStripItem In ToolStrip.Items
             it.Enabled = (it Is cmdSav OrElse it Is cmdRev) = editing
         Next
+    End Sub
+    ' ---- New invoice ----
+    Private Sub cmdNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdNew.Click
+        If Not AlowAdd Then txtMessage.Text = "You are not allowed to add invoices" : Exit Sub
+        ClearFields()
+        MaxCode = GetData("SELECT coalesce(max(vochno), 0) + 1 FROM slsinvoice WHERE vochtype = 'SLS'").Rows(0)(0)
+        vochtype.Text = "SLS" : vochno.Text = CInt(MaxCode)
+        vochdate.Value = mCurrDate
+        invctype.SelectedItem = "COMMERCIAL"
+        DataGridView1.Rows.Add()
+        AddMode = True
+        SetMode(True)
+        txtMessage.Text = "New invoice"
+    End Sub
+
+    ' ---- Customer ----
+    Private Sub corrcode_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles corrcode.Validated
+        If Not corrcode.ReadOnly Then FillCustomer()
+    End Sub
+
+    Private Sub FillCustomer()
+        corrdesc.Text = ""
+        If Trim(corrcode.Text) <> "" Then
+            Dim dt = GetData("SELECT corrdesc FROM customers WHERE corrcode = @p0", Trim(corrcode.Text))
+            If dt.Rows.Count = 0 Then
+                txtMessage.Text = "Customer Id " & corrcode.Text & " not found"
+            Else
+                corrdesc.Text = dt.Rows(0)(0).ToString : prtyname.Text = corrdesc.Text
+            End If
+        End If
+        ShowAdv()
+    End Sub
+
+    Private Sub h_corrcode_Click(ByVal sender As Object, ByVal e As EventArgs) Handles h_corrcode.Click
+        dtFindHelpData = GetData("SELECT corrcode AS ""Customer Id"", corrdesc AS ""Customer Name"" FROM customers ORDER BY corrcode")
+        Dim code = PickList("Customers")
+        If code <> "" Then corrcode.Text = code : FillCustomer()
+    End Sub
+
+    ' A small list of dtFindHelpData; double-click or Enter picks the row's first column, closing picks nothing.
+    Private Function PickList(ByVal title As String) As String
+        Dim picked = ""
+        Using frm As New Form, grd As New DataGridView
+            frm.Text = title : frm.Size = New Size(450, 350) : frm.StartPosition = FormStartPosition.CenterParent
+            grd.Dock = DockStyle.Fill : grd.ReadOnly = True : grd.AllowUserToAddRows = False
+            grd.SelectionMode = DataGridViewSelectionMode.FullRowSelect
+            grd.DataSource = dtFindHelpData
+            Dim pick = Sub()
+                           If grd.CurrentRow Is Nothing Then Exit Sub
+                           picked = grd.CurrentRow.Cells(0).Value.ToString
+                           frm.Close()
+                       End Sub
+            AddHandler grd.CellDoubleClick, Sub(s, ev) If ev.RowIndex >= 0 Then pick()
+            AddHandler grd.KeyDown, Sub(s, ev)
+                                        If ev.KeyCode <> Keys.Enter Then Exit Sub
+                                        ev.Handled = True
+                                        pick()
+                                    End Sub
+            frm.Controls.Add(grd)
+            frm.ShowDialog(Me)
+        End Using
+        Return picked
+    End Function
+
+    ' ---- Lines ----
+    Private Sub BAdd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BAdd.Click
+        DataGridView1.Rows.Add()
+    End Sub
+
+    Private Sub BDel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BDel.Click
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        DataGridView1.Rows.Remove(DataGridView1.CurrentRow)
+        CalcTotals()
+    End Sub
+
+    Private Sub DataGridView1_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
+        If Not cmdSav.Enabled OrElse e.RowIndex < 0 Then Exit Sub
+        Dim r = DataGridView1.Rows(e.RowIndex), col = DataGridView1.Columns(e.ColumnIndex).Name
+        If col = "itemcode" Then
+            Dim code = Trim(r.Cells(col).Value & "")
+            Dim dt = GetData("SELECT itemdesc FROM items WHERE itemcode = @p0", code)
+            r.Cells("itemdesc").Value = If(dt.Rows.Count = 0, "", dt.Rows(0)(0).ToString)
+            If dt.Rows.Count = 0 AndAlso code <> "" Then txtMessage.Text = "Item Id " & code & " not found"
+        ElseIf {"qty", "rate", "discamnt", "staxrate"}.Contains(col) Then
+            Dim amount = Math.Round(Val(r.Cells("qty").Value) * Val(r.Cells("rate").Value), 2)
+            Dim disc = Val(r.Cells("discamnt").Value)
+            Dim stax = Math.Round((amount - disc) * Val(r.Cells("staxrate").Value) / 100, 2)
+            r.Cells("amount").Value = amount : r.Cells("staxamnt").Value = stax
+            r.Cells("netamnt").Value = amount - disc + stax
+            CalcTotals()
+        End If
+    End Sub
+
+    ' ---- Advance ----
+    Private Sub ShowAdvance_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ShowAdvance.CheckedChanged
+        ShowAdv()
+    End Sub
+
+    Private Sub ShowAdv()
+        custadv.Text = "" : netbalance.Text = ""
+        If Not ShowAdvance.Checked Then Exit Sub
+        Dim dt = GetData("SELECT coalesce(custadv, 0) FROM customers WHERE corrcode = @p0", Trim(corrcode.Text))
+        Dim adv As Decimal = If(dt.Rows.Count = 0, 0, dt.Rows(0)(0))
+        custadv.Text = Format(adv, "0.00")
+        netbalance.Text = Format(CDec(tnetamnt.Text) - adv, "0.00")
+    End Sub
+
+    ' ---- Save ----
+    Private Sub CheckData()
+        mErrMessage = ""
+        Dim codes = (From r As DataGridViewRow In DataGridView1.Rows Let c = Trim(r.Cells("itemcode").Value & "") Where c <> "" Select c).ToList
+        If Trim(corrcode.Text) = "" Then
+            mErrMessage = "Customer Id is required"
+        ElseIf GetData("SELECT 1 FROM customers WHERE corrcode = @p0", Trim(corrcode.Text)).Rows.Count = 0 Then
+            mErrMessage = "Customer Id " & corrcode.Text & " not found"
+        ElseIf codes.Count = 0 Then
+            mErrMessage = "Enter at least one line with an item"
+        Else
+            For Each c In codes
+                If GetData("SELECT 1 FROM items WHERE itemcode = @p0", c).Rows.Count = 0 Then mErrMessage = "Item Id " & c & " not found" : Exit For
+            Next
+        End If
+        misErrors = mErrMessage <> ""
+    End Sub
+
+    Private Sub cmdSav_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdSav.Click
+        DataGridView1.EndEdit()
+        CheckData()
+        If misErrors Then txtMessage.Text = mErrMessage : Exit Sub
+        Dim tranno = mtranno
+        Using cn = OpenConn(), tr = cn.BeginTransaction()
+            Dim hdr() As Object = {vochdate.Value.Date, invctype.Text, Trim(corrcode.Text), prtyname.Text, projdesc.Text, refno.Text, remarks.Text, staxinvno.Text, srbinvno.Text, tranno}
+            If AddMode Then
+                tranno = MakeCmd("INSERT INTO slsinvoice (vochtype, vochno, vochdate, invctype, corrcode, prtyname, projdesc, refno, remarks, staxinvno, srbinvno) " &
+                    "SELECT 'SLS', coalesce(max(vochno), 0) + 1, @p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8 FROM slsinvoice WHERE vochtype = 'SLS' RETURNING tranno", cn, tr, hdr.Take(9).ToArray).ExecuteScalar()
+            Else
+                MakeCmd("UPDATE slsinvoice SET vochdate = @p0, invctype = @p1, corrcode = @p2, prtyname = @p3, projdesc = @p4, refno = @p5, remarks = @p6, staxinvno = @p7, srbinvno = @p8 WHERE tranno = @p9", cn, tr, hdr).ExecuteNonQuery()
+                MakeCmd("DELETE FROM slsinvdetail WHERE tranno = @p0", cn, tr, {tranno}).ExecuteNonQuery()
+            End If
+            Dim srno = 0
+            For Each r As DataGridViewRow In DataGridView1.Rows
+                If Trim(r.Cells("itemcode").Value & "") = "" Then Continue For
+                srno += 1
+                Dim v() As Object = {tranno, srno, Trim(r.Cells("itemcode").Value), 0, 0, 0, 0, 0, 0, 0}
+                For i = 3 To 9
+                    v(i) = Val(r.Cells(i - 1).Value)
+                Next
+                MakeCmd("INSERT INTO slsinvdetail (tranno, srno, itemcode, qty, rate, amount, discamnt, staxrate, staxamnt, netamnt) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9)", cn, tr, v).ExecuteNonQuery()
+            Next
+            tr.Commit()
+        End Using
+        AddMode = False
+        ShowRecord(tranno)
+        SetMode(False)
+        txtMessage.Text = "Invoice " & vochno.Text & " saved"
     End Sub
 End Class
