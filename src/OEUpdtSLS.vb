@@ -428,4 +428,56 @@ Partial Public Class OEUpdtSLS
         SetMode(False)
         txtMessage.Text = "Invoice " & vochno.Text & " saved"
     End Sub
+    ' ---- Edit, Undo, Cancel ----
+    Private Sub cmdEdt_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdEdt.Click
+        If Not AlowEdt Then
+            txtMessage.Text = "You are not allowed to edit invoices"
+        ElseIf mtranno = 0 Then
+            txtMessage.Text = "No invoice to edit"
+        ElseIf isCancel.Visible Then
+            txtMessage.Text = "A cancelled invoice cannot be edited"
+        Else
+            AddMode = False
+            SetMode(True)
+            txtMessage.Text = "Editing invoice " & vochno.Text
+        End If
+    End Sub
+
+    Private Sub cmdRev_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdRev.Click
+        AddMode = False
+        ShowRecord(mtranno)
+        SetMode(False)
+        txtMessage.Text = "Changes undone"
+    End Sub
+
+    Private Sub cmdDel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDel.Click
+        If Not AlowDel Then
+            txtMessage.Text = "You are not allowed to cancel invoices"
+        ElseIf mtranno = 0 Then
+            txtMessage.Text = "No invoice to cancel"
+        ElseIf isCancel.Visible Then
+            txtMessage.Text = "Invoice " & vochno.Text & " is already cancelled"
+        Else
+            Using cn = OpenConn()
+                MakeCmd("UPDATE slsinvoice SET iscancel = true WHERE tranno = @p0", cn, Nothing, {mtranno}).ExecuteNonQuery()
+            End Using
+            ShowRecord(mtranno)
+            txtMessage.Text = "Invoice " & vochno.Text & " cancelled"
+        End If
+    End Sub
+
+    ' ---- Previous and Next ----
+    Private Sub cmdPrev_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdPrev.Click
+        MoveTo(FindTranno("AND vochno < @p0 ORDER BY vochno DESC", CInt(CurRec)), "This is the first invoice")
+    End Sub
+
+    Private Sub cmdNext_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdNext.Click
+        MoveTo(FindTranno("AND vochno > @p0 ORDER BY vochno", CInt(CurRec)), "This is the last invoice")
+    End Sub
+
+    Private Sub MoveTo(ByVal tranno As Integer, ByVal atEnd As String)
+        If tranno = 0 Then txtMessage.Text = atEnd : Exit Sub
+        ShowRecord(tranno)
+        txtMessage.Text = ""
+    End Sub
 End Class
