@@ -195,6 +195,8 @@ Partial Public Class OEUpdtSLS
         For Each c In {"itemdesc", "amount", "staxamnt", "netamnt"}
             DataGridView1.Columns(c).ReadOnly = True
         Next
+        FindGrid.ReadOnly = True : FindGrid.AllowUserToAddRows = False
+        detail_summary.SelectedItem = "SUMMARY"
         mQuery = "SELECT h.*, c.corrdesc FROM slsinvoice h LEFT JOIN customers c ON c.corrcode = h.corrcode WHERE h.vochtype = 'SLS'"
         ShowRecord(FindTranno("ORDER BY vochno DESC"))
         SetMode(False)
@@ -479,5 +481,43 @@ Partial Public Class OEUpdtSLS
         If tranno = 0 Then txtMessage.Text = atEnd : Exit Sub
         ShowRecord(tranno)
         txtMessage.Text = ""
+    End Sub
+    ' ---- List-View ----
+    Private Sub cmdFind_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdFind.Click
+        TabControl1.SelectedTab = TabPage2
+    End Sub
+
+    Private Sub FindNow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FindNow.Click
+        Dim prms As New List(Of Object)
+        Dim P = Function(value As Object) As String
+                    prms.Add(value)
+                    Return "@p" & (prms.Count - 1)
+                End Function
+        Dim Part = Function(col As String, box As TextBox) If(Trim(box.Text) = "", "", " AND strpos(lower(" & col & "), lower(" & P(Trim(box.Text)) & ")) > 0")
+        mFindCond = Part("h.corrcode", Findacctcode) & Part("c.corrdesc", FindAcct)
+        If Trim(findvochno.Text) <> "" Then mFindCond &= " AND h.vochno = " & P(CInt(Val(findvochno.Text)))
+        Dim types As New List(Of String)
+        If CheckBox1.Checked Then types.Add("COMMERCIAL")
+        If CheckBox2.Checked Then types.Add("SALESTAX")
+        If CheckBox3.Checked Then types.Add("SRB")
+        If types.Count > 0 Then mFindCond &= " AND h.invctype = ANY(" & P(types.ToArray) & ")"
+        Dim itemCond = Part("d.itemcode", finditemcode) & Part("i.itemdesc", FindItem)
+        If detail_summary.Text = "DETAIL" Then
+            mFindQuery = "SELECT h.vochno, h.vochdate, h.corrcode, c.corrdesc, d.itemcode, i.itemdesc, d.qty, d.rate, d.netamnt FROM slsinvoice h JOIN slsinvdetail d ON d.tranno = h.tranno " &
+                "LEFT JOIN customers c ON c.corrcode = h.corrcode LEFT JOIN items i ON i.itemcode = d.itemcode WHERE h.vochtype = 'SLS'" & mFindCond & itemCond & " ORDER BY h.vochno, d.srno"
+        Else
+            If itemCond <> "" Then mFindCond &= " AND EXISTS (SELECT 1 FROM slsinvdetail d LEFT JOIN items i ON i.itemcode = d.itemcode WHERE d.tranno = h.tranno" & itemCond & ")"
+            mFindQuery = "SELECT h.vochno, h.vochdate, h.invctype, h.corrcode, c.corrdesc, (SELECT sum(d.netamnt) FROM slsinvdetail d WHERE d.tranno = h.tranno) AS netamnt, h.iscancel " &
+                "FROM slsinvoice h LEFT JOIN customers c ON c.corrcode = h.corrcode WHERE h.vochtype = 'SLS'" & mFindCond & " ORDER BY h.vochno"
+        End If
+        FindGrid.DataSource = GetData(mFindQuery, prms.ToArray)
+        txtMessage.Text = FindGrid.Rows.Count & " row(s) found"
+    End Sub
+
+    Private Sub FindGrid_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles FindGrid.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        If cmdSav.Enabled Then txtMessage.Text = "Save or undo the invoice first" : Exit Sub
+        ShowRecord(FindTranno("AND vochno = @p0", FindGrid.Rows(e.RowIndex).Cells("vochno").Value))
+        TabControl1.SelectedTab = TabPage1
     End Sub
 End Class
