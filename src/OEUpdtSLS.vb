@@ -520,4 +520,30 @@ Partial Public Class OEUpdtSLS
         ShowRecord(FindTranno("AND vochno = @p0", FindGrid.Rows(e.RowIndex).Cells("vochno").Value))
         TabControl1.SelectedTab = TabPage1
     End Sub
+    ' ---- Printing ----
+    Private Sub cmdPrvw_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdPrvw11.Click, cmdPrvw12.Click, cmdPrvw13.Click, cmdPrvw14.Click, cmdPrvw15.Click, cmdPrvw16.Click, cmdPrvw17.Click
+        Select Case CType(sender, ToolStripItem).Name
+            Case "cmdPrvw11" : PrintInvoice("SLSCommLtrHd")
+            Case "cmdPrvw12" : PrintInvoice("SLSStaxLtrHd")
+            Case "cmdPrvw13" : PrintInvoice("SLSSRBLtrHd")
+            Case "cmdPrvw14" : PrintInvoice("SLSQualera")
+            Case "cmdPrvw15" : PrintInvoice("SLSZenmeVia")
+            Case "cmdPrvw16" : PrintInvoice("SLSSalesTax")
+            Case "cmdPrvw17" : PrintInvoice("SLSSRB")
+        End Select
+    End Sub
+
+    ' Prints the invoice shown, its header with each of its lines, with the report Reports\<rptName>.rpt.
+    Private Sub PrintInvoice(ByVal rptName As String)
+        If Not AlowPrnt Then txtMessage.Text = "You are not allowed to print invoices" : Exit Sub
+        If mtranno = 0 OrElse cmdSav.Enabled Then txtMessage.Text = "Show a saved invoice to print" : Exit Sub
+        Dim dt = GetData("SELECT h.vochtype, h.vochno, h.vochdate, h.invctype, h.corrcode, c.corrdesc, h.prtyname, h.projdesc, h.refno, h.staxinvno, h.srbinvno, h.remarks, " &
+            "d.itemcode, i.itemdesc, d.qty, d.rate, d.amount, d.discamnt, d.staxrate, d.staxamnt, d.netamnt FROM slsinvoice h JOIN slsinvdetail d ON d.tranno = h.tranno " &
+            "LEFT JOIN customers c ON c.corrcode = h.corrcode LEFT JOIN items i ON i.itemcode = d.itemcode WHERE h.tranno = @p0 ORDER BY d.srno", mtranno)
+        Dim rpt As New ReportDocument
+        rpt.Load(Path.Combine(Application.StartupPath, "Reports", rptName & ".rpt"))
+        rpt.SetDataSource(dt)
+        rpt.PrintToPrinter(1, False, 0, 0)
+        txtMessage.Text = "Invoice " & vochno.Text & " printed"
+    End Sub
 End Class
