@@ -154,6 +154,7 @@ Partial Public Class OEUpdtSLS
     ''' Boolean fields start False, so each flag reads False until it is explicitly assigned.
     ''' </summary>
     Dim AlowAdd, AlowEdt, AlowDel, AlowPrnt As Boolean     ' For Assuring Permission for ADD/EDIT/DELETE/PRINT
+
     ' ---- Database ----
     Private Function OpenConn() As NpgsqlConnection
         Dim cn As New NpgsqlConnection(ConfigurationManager.ConnectionStrings("OEUpdtSLS").ConnectionString)
@@ -252,7 +253,7 @@ Partial Public Class OEUpdtSLS
         Dim t(3) As Decimal, cols = {"amount", "discamnt", "staxamnt", "netamnt"}
         For Each r As DataGridViewRow In DataGridView1.Rows
             For i = 0 To 3
-                t(i) += Val(r.Cells(cols(i)).Value & "")
+                t(i) += Val(r.Cells(cols(i)).Value)
             Next
         Next
         tamount.Text = Format(t(0), "0.00") : tdiscamnt.Text = Format(t(1), "0.00")
@@ -275,6 +276,7 @@ Partial Public Class OEUpdtSLS
             it.Enabled = (it Is cmdSav OrElse it Is cmdRev) = editing
         Next
     End Sub
+
     ' ---- New invoice ----
     Private Sub cmdNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdNew.Click
         If Not AlowAdd Then txtMessage.Text = "You are not allowed to add invoices" : Exit Sub
@@ -362,7 +364,7 @@ Partial Public Class OEUpdtSLS
             Dim disc = Val(r.Cells("discamnt").Value)
             Dim stax = Math.Round((amount - disc) * Val(r.Cells("staxrate").Value) / 100, 2)
             r.Cells("amount").Value = amount : r.Cells("staxamnt").Value = stax
-            r.Cells("netamnt").Value = amount - disc + stax
+            r.Cells("netamnt").Value = Math.Round(amount - disc + stax, 2)
             CalcTotals()
         End If
     End Sub
@@ -430,6 +432,7 @@ Partial Public Class OEUpdtSLS
         SetMode(False)
         txtMessage.Text = "Invoice " & vochno.Text & " saved"
     End Sub
+
     ' ---- Edit, Undo, Cancel ----
     Private Sub cmdEdt_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdEdt.Click
         If Not AlowEdt Then
@@ -482,6 +485,7 @@ Partial Public Class OEUpdtSLS
         ShowRecord(tranno)
         txtMessage.Text = ""
     End Sub
+
     ' ---- List-View ----
     Private Sub cmdFind_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdFind.Click
         TabControl1.SelectedTab = TabPage2
@@ -520,6 +524,7 @@ Partial Public Class OEUpdtSLS
         ShowRecord(FindTranno("AND vochno = @p0", FindGrid.Rows(e.RowIndex).Cells("vochno").Value))
         TabControl1.SelectedTab = TabPage1
     End Sub
+
     ' ---- Printing ----
     Private Sub cmdPrvw_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdPrvw11.Click, cmdPrvw12.Click, cmdPrvw13.Click, cmdPrvw14.Click, cmdPrvw15.Click, cmdPrvw16.Click, cmdPrvw17.Click
         Select Case CType(sender, ToolStripItem).Name
