@@ -189,7 +189,7 @@ Partial Public Class OEUpdtSLS
         For Each r As DataRow In GetData("SELECT projdesc FROM projects ORDER BY projdesc").Rows
             projdesc.Items.Add(r(0))
         Next
-        DataGridView1.AllowUserToAddRows = False
+        DataGridView1.AllowUserToAddRows = False : DataGridView1.AllowUserToDeleteRows = False
         For Each c In {"itemcode|Item Id", "itemdesc|Item Name", "qty|Qty", "rate|Rate", "amount|Amount", "discamnt|Discount", "staxrate|S.Tax %", "staxamnt|S.Tax", "netamnt|Net Amount"}
             DataGridView1.Columns.Add(c.Split("|")(0), c.Split("|")(1))
         Next
@@ -218,6 +218,7 @@ Partial Public Class OEUpdtSLS
         For Each t In {vochtype, vochno, corrcode, corrdesc, prtyname, refno, remarks, staxinvno, srbinvno, sordno}
             t.Text = ""
         Next
+        corrcode.Modified = False
         invctype.SelectedIndex = -1
         projdesc.Text = ""
         vochdate.Value = mCurrDate
@@ -293,7 +294,7 @@ Partial Public Class OEUpdtSLS
 
     ' ---- Customer ----
     Private Sub corrcode_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles corrcode.Validated
-        If Not corrcode.ReadOnly Then FillCustomer()
+        If Not corrcode.ReadOnly AndAlso corrcode.Modified Then corrcode.Modified = False : FillCustomer()
     End Sub
 
     Private Sub FillCustomer()
@@ -360,11 +361,11 @@ Partial Public Class OEUpdtSLS
             r.Cells("itemdesc").Value = If(dt.Rows.Count = 0, "", dt.Rows(0)(0).ToString)
             If dt.Rows.Count = 0 AndAlso code <> "" Then txtMessage.Text = "Item Id " & code & " not found"
         ElseIf {"qty", "rate", "discamnt", "staxrate"}.Contains(col) Then
-            Dim amount = Math.Round(Val(r.Cells("qty").Value) * Val(r.Cells("rate").Value), 2)
-            Dim disc = Val(r.Cells("discamnt").Value)
-            Dim stax = Math.Round((amount - disc) * Val(r.Cells("staxrate").Value) / 100, 2)
+            Dim amount = Math.Round(CDec(Val(r.Cells("qty").Value)) * CDec(Val(r.Cells("rate").Value)), 2, MidpointRounding.AwayFromZero)
+            Dim disc = CDec(Val(r.Cells("discamnt").Value))
+            Dim stax = Math.Round((amount - disc) * CDec(Val(r.Cells("staxrate").Value)) / 100, 2, MidpointRounding.AwayFromZero)
             r.Cells("amount").Value = amount : r.Cells("staxamnt").Value = stax
-            r.Cells("netamnt").Value = Math.Round(amount - disc + stax, 2)
+            r.Cells("netamnt").Value = Math.Round(amount - disc + stax, 2, MidpointRounding.AwayFromZero)
             CalcTotals()
         End If
     End Sub
@@ -393,6 +394,8 @@ Partial Public Class OEUpdtSLS
             mErrMessage = "Customer Id " & corrcode.Text & " not found"
         ElseIf codes.Count = 0 Then
             mErrMessage = "Enter at least one line with an item"
+        ElseIf (From r As DataGridViewRow In DataGridView1.Rows Where Trim(r.Cells("itemcode").Value & "") = "" AndAlso (Val(r.Cells("amount").Value) <> 0 OrElse Val(r.Cells("netamnt").Value) <> 0)).Any Then
+            mErrMessage = "Enter the Item Id on each line with an amount"
         Else
             For Each c In codes
                 If GetData("SELECT 1 FROM items WHERE itemcode = @p0", c).Rows.Count = 0 Then mErrMessage = "Item Id " & c & " not found" : Exit For
@@ -402,6 +405,7 @@ Partial Public Class OEUpdtSLS
     End Sub
 
     Private Sub cmdSav_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdSav.Click
+        corrcode_Validated(corrcode, EventArgs.Empty)   ' a toolbar click does not take the focus from Customer Id
         DataGridView1.EndEdit()
         CheckData()
         If misErrors Then txtMessage.Text = mErrMessage : Exit Sub
@@ -499,7 +503,7 @@ Partial Public Class OEUpdtSLS
                 End Function
         Dim Part = Function(col As String, box As TextBox) If(Trim(box.Text) = "", "", " AND strpos(lower(" & col & "), lower(" & P(Trim(box.Text)) & ")) > 0")
         mFindCond = Part("h.corrcode", Findacctcode) & Part("c.corrdesc", FindAcct)
-        If Trim(findvochno.Text) <> "" Then mFindCond &= " AND h.vochno = " & P(CInt(Val(findvochno.Text)))
+        If Trim(findvochno.Text) <> "" Then mFindCond &= " AND h.vochno = " & P(Val(findvochno.Text))
         Dim types As New List(Of String)
         If CheckBox1.Checked Then types.Add("COMMERCIAL")
         If CheckBox2.Checked Then types.Add("SALESTAX")

@@ -33,12 +33,20 @@ Public Class EntryTests
         Dim f = OpenForm()
         f.cmdNew.PerformClick()
         f.corrcode.Focus()
-        f.corrcode.Text = "C002"
+        f.corrcode.Text = "C002" : f.corrcode.Modified = True
         f.refno.Focus()
         Assert.Equal("Beta Stores", f.corrdesc.Text)
         Assert.Equal("Beta Stores", f.prtyname.Text)
+        f.prtyname.Text = "Beta Party"
         f.corrcode.Focus()
-        f.corrcode.Text = "XX"
+        f.refno.Focus()
+        Assert.Equal("Beta Party", f.prtyname.Text)
+        f.corrcode.Focus()
+        f.corrcode.Text = "C001" : f.corrcode.Modified = True
+        f.cmdSav.PerformClick()
+        Assert.Equal({"Alpha Traders", "Alpha Traders"}, {f.corrdesc.Text, f.prtyname.Text})
+        f.corrcode.Focus()
+        f.corrcode.Text = "XX" : f.corrcode.Modified = True
         f.refno.Focus()
         Assert.Equal("", f.corrdesc.Text)
         Assert.Contains("not found", f.txtMessage.Text)
@@ -70,7 +78,7 @@ Public Class EntryTests
         f.cmdNew.PerformClick()
         SetLine(f, 0, "I01", "2", "100", "10", "17")
         Assert.Equal("Widget", f.DataGridView1.Rows(0).Cells("itemdesc").Value)
-        Assert.Equal({200.0, 32.3, 222.3}, {f.DataGridView1.Rows(0).Cells("amount").Value, f.DataGridView1.Rows(0).Cells("staxamnt").Value, f.DataGridView1.Rows(0).Cells("netamnt").Value})
+        Assert.Equal({200D, 32.3D, 222.3D}, {f.DataGridView1.Rows(0).Cells("amount").Value, f.DataGridView1.Rows(0).Cells("staxamnt").Value, f.DataGridView1.Rows(0).Cells("netamnt").Value})
         f.BAdd.PerformClick()
         SetLine(f, 1, "ZZ", "3", "10")
         Assert.Contains("Item Id ZZ not found", f.txtMessage.Text)
@@ -79,6 +87,8 @@ Public Class EntryTests
         f.BDel.PerformClick()
         Assert.Equal(1, f.DataGridView1.Rows.Count)
         Assert.Equal({"30.00", "30.00"}, {f.tamount.Text, f.tnetamnt.Text})
+        SetLine(f, 0, "I01", "1", "100.50", "0", "17")
+        Assert.Equal({"17.09", "117.59"}, {f.tstaxamnt.Text, f.tnetamnt.Text})
         f.Close()
     End Sub
 
@@ -89,7 +99,7 @@ Public Class EntryTests
         f.cmdNew.PerformClick()
         f.ShowAdvance.Checked = True
         f.corrcode.Focus()
-        f.corrcode.Text = "C001"
+        f.corrcode.Text = "C001" : f.corrcode.Modified = True
         f.refno.Focus()
         Assert.Equal({"500.00", "-500.00"}, {f.custadv.Text, f.netbalance.Text})
         SetLine(f, 0, "I01", "2", "300")
@@ -118,6 +128,12 @@ Public Class EntryTests
         Assert.Equal("Item Id ZZ not found", f.txtMessage.Text)
         Assert.True(f.cmdSav.Enabled)
         SetLine(f, 0, "I02", "3", "5")
+        f.BAdd.PerformClick()
+        SetLine(f, 1, "", "2", "5")
+        f.cmdSav.PerformClick()
+        Assert.Equal("Enter the Item Id on each line with an amount", f.txtMessage.Text)
+        f.DataGridView1.CurrentCell = f.DataGridView1.Rows(1).Cells(0)
+        f.BDel.PerformClick()
         f.prtyname.Text = "Beta Party" : f.refno.Text = "PO-9" : f.projdesc.Text = "Main" : f.invctype.SelectedItem = "SRB"
         f.cmdSav.PerformClick()
         Assert.Equal("Invoice 2 saved", f.txtMessage.Text)

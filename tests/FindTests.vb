@@ -52,6 +52,9 @@ Public Class FindTests
         f.FindNow.PerformClick()
         Assert.Equal(0, f.FindGrid.Rows.Count)
         Assert.Equal("0 row(s) found", f.txtMessage.Text)
+        f.findvochno.Text = "99999999999"
+        f.FindNow.PerformClick()
+        Assert.Equal(0, f.FindGrid.Rows.Count)
         f.Close()
     End Sub
 End Class

@@ -4,6 +4,9 @@ Public Class RecordTests
         Reset()
         AddInvoice(1) : AddInvoice(2)
         Dim f = OpenForm()
+        f.DataGridView1.Rows(0).Selected = True
+        GetType(DataGridView).GetMethod("ProcessDeleteKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.DataGridView1, {Keys.Delete})
+        Assert.Equal(2, f.DataGridView1.Rows.Count)
         f.cmdEdt.PerformClick()
         Assert.False(f.corrcode.ReadOnly)
         f.refno.Text = "PO-7"
