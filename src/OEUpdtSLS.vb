@@ -361,11 +361,12 @@ Partial Public Class OEUpdtSLS
             r.Cells("itemdesc").Value = If(dt.Rows.Count = 0, "", dt.Rows(0)(0).ToString)
             If dt.Rows.Count = 0 AndAlso code <> "" Then txtMessage.Text = "Item Id " & code & " not found"
         ElseIf {"qty", "rate", "discamnt", "staxrate"}.Contains(col) Then
-            Dim amount = Math.Round(CDec(Val(r.Cells("qty").Value)) * CDec(Val(r.Cells("rate").Value)), 2, MidpointRounding.AwayFromZero)
-            Dim disc = CDec(Val(r.Cells("discamnt").Value))
-            Dim stax = Math.Round((amount - disc) * CDec(Val(r.Cells("staxrate").Value)) / 100, 2, MidpointRounding.AwayFromZero)
+            Dim Num = Function(c As String) CDec(Val(r.Cells(c).Value))
+            Dim Round2 = Function(x As Decimal) Math.Round(x, 2, MidpointRounding.AwayFromZero)
+            Dim amount = Round2(Num("qty") * Num("rate")), disc = Num("discamnt")
+            Dim stax = Round2((amount - disc) * Num("staxrate") / 100)
             r.Cells("amount").Value = amount : r.Cells("staxamnt").Value = stax
-            r.Cells("netamnt").Value = Math.Round(amount - disc + stax, 2, MidpointRounding.AwayFromZero)
+            r.Cells("netamnt").Value = Round2(amount - disc + stax)
             CalcTotals()
         End If
     End Sub
