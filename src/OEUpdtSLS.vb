@@ -3,10 +3,6 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class OEUpdtSLS
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' InitializeComponent must run before any control field is read. Until it runs, every control
-    ''' field is Nothing.
-    ''' </summary>
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         InitializeComponent()
@@ -15,11 +11,7 @@ Partial Public Class OEUpdtSLS
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Try/Finally makes sure the base form releases its window handle even if disposing the
-        ' component list throws.
         Try
-            ' When disposing is False the call comes from the finalizer, so other managed objects
-            ' such as the component container must not be touched.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
@@ -31,10 +23,6 @@ Partial Public Class OEUpdtSLS
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' Handles clauses attach to controls through these WithEvents fields. Assigning a new object
-    ''' to a field detaches the handlers from the old object and attaches them to the new one.
-    ''' </summary>
     Friend WithEvents lblLine As System.Windows.Forms.Label
     Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
     Friend WithEvents cmdSav As System.Windows.Forms.ToolStripButton
@@ -137,22 +125,12 @@ Partial Public Class OEUpdtSLS
     Dim ActiInit, CurRec, AddMode, misErrors As VariantType
     Dim mQuery As String   ' SQL Query for Retrieving Records
     Dim MaxCode, CurrCode As VariantType    ' Next Unique Code
-    ''' <summary>
-    ''' Starts at 0 until assigned.
-    ''' </summary>
     Dim mtranno As Integer
-    ''' <summary>
-    ''' Holds Nothing until a table is assigned, so reading rows before then throws
-    ''' NullReferenceException.
-    ''' </summary>
     Dim dtFindHelpData As DataTable
     Dim mFindQuery As String
     Dim mFindCond As String
     Dim mErrMessage As String
     Dim mCurrDate As Date
-    ''' <summary>
-    ''' Boolean fields start False, so each flag reads False until it is explicitly assigned.
-    ''' </summary>
     Dim AlowAdd, AlowEdt, AlowDel, AlowPrnt As Boolean     ' For Assuring Permission for ADD/EDIT/DELETE/PRINT
 
     ' ---- Database ----
